@@ -1,0 +1,4 @@
+Partial Public Class frmNotes
+    Inherits System.Windows.Forms.Form
+
+End Class
