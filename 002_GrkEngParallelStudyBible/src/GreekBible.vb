@@ -25,8 +25,8 @@ Public Class GreekBibleBook
     Private Path As String
     Private Title As String
     ''' <summary>
-    ''' Each entry is "loxhi": lo is the zero-based line where the verse starts, hi the line
-    ''' where the next verse starts, or the file's last line for the final verse.
+    ''' Each entry is "loxhi": lo is the zero-based line where the verse starts, hi its last
+    ''' line: the line before the next verse starts, or the file's last line for the final verse.
     ''' </summary>
     Private Reference(MaxChapters, MaxVerses) As String
     'Chapter, verse
@@ -100,7 +100,7 @@ Public Class GreekBibleBook
                     StrVerse = temp
                 Else
                     'store reference, and add to array
-                    AddReference(StrVerse, vOrigLno & "x" & lno)
+                    AddReference(StrVerse, vOrigLno & "x" & (lno - 1))
                     vOrigLno = lno
                     LastPos = LastPos + (StrVerse.Length + 1) '\n; verse just added
                     StrVerse = temp
