@@ -2,18 +2,25 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Runs every [Test] method of this assembly from the test output folder, where
-''' Application.StartupPath finds the sample data. The exit code is the number of failures.
+''' Application.StartupPath finds the sample data. An argument runs only the tests whose names
+''' hold it. The exit code is the number of failures.
 ''' </summary>
 Module TestRunner
     <STAThread()> _
     Function Main(ByVal args() As String) As Integer
         Dim failed, passed As Integer
+        ' "--child Method" runs a shared method of StudyBibleTests alone, for a test that needs a
+        ' process of its own.
+        If args.Length = 2 AndAlso args(0) = "--child" Then Return CInt(GetType(StudyBibleTests).GetMethod(args(1)).Invoke(Nothing, Nothing))
         For Each t As Type In GetType(TestRunner).Assembly.GetTypes()
             For Each m As MethodInfo In t.GetMethods()
                 If m.GetCustomAttributes(GetType(TestAttribute), False).Length = 0 Then Continue For
                 If args.Length > 0 AndAlso Not m.Name.Contains(args(0)) Then Continue For
                 Try
-                    m.Invoke(Activator.CreateInstance(t), Nothing)
+                    ' A fresh NUnit context, so that a failure is not counted again in the next test.
+                    Using New NUnit.Framework.Internal.TestExecutionContext.IsolatedContext()
+                        m.Invoke(Activator.CreateInstance(t), Nothing)
+                    End Using
                     passed += 1
                     Console.WriteLine("PASS " & t.Name & "." & m.Name)
                 Catch ex As TargetInvocationException

@@ -16,6 +16,9 @@ Public Class ReferenceLibrary
         ' Each Greek translation is a folder; each English translation is a single file.
         Dim GBooks() As String = Directory.GetDirectories(Application.StartupPath + "\References\Greek")
         Dim EBooks() As String = Directory.GetFiles(Application.StartupPath + "\References\English")
+        ' Name order, as Windows lists them; other systems list them in no fixed order.
+        Array.Sort(GBooks)
+        Array.Sort(EBooks)
         ' One progress step per translation loaded.
         fProg.ProgressBar1.Maximum = GBooks.Length + EBooks.Length
         fProg.ProgressBar1.Value = 0
@@ -26,7 +29,7 @@ Public Class ReferenceLibrary
         For i = 0 To GBooks.Length - 1
             GrkBibles(i) = New GreekBible(GBooks(i))
             ' The title is the folder name, for example "...\References\Greek\Name" gives "Name".
-            GrkBibles(i).Title = GBooks(i).Replace(Application.StartupPath + "\References\Greek\", "")
+            GrkBibles(i).Title = IO.Path.GetFileName(GBooks(i))
             fProg.ProgressBar1.Value += 1
             Application.DoEvents()
         Next i
@@ -35,7 +38,7 @@ Public Class ReferenceLibrary
         ReDim EngBibles(EBooks.Length - 1)
         For i = 0 To EBooks.Length - 1
             EngBibles(i) = New EnglishBible(EBooks(i))
-            EngBibles(i).Title = EBooks(i).Replace(Application.StartupPath + "\References\English\", "")
+            EngBibles(i).Title = IO.Path.GetFileName(EBooks(i))
             ' English titles also drop the extension, so "Name.txt" becomes "Name".
             EngBibles(i).Title = EngBibles(i).Title.Replace(".txt", "")
             fProg.ProgressBar1.Value += 1

@@ -239,8 +239,7 @@ Public Class GreekBibleBook
 End Class
 
 ''' <summary>
-''' A folder in which every file becomes one book, in the order Directory.GetFiles returns them,
-''' marker files included.
+''' A folder in which every file becomes one book, in name order, marker files included.
 ''' </summary>
 Public Class GreekBible
 
@@ -253,6 +252,7 @@ Public Class GreekBible
         FullPath = filename
         Dim bfiles As String()
         bfiles = Directory.GetFiles(FullPath)
+        Array.Sort(bfiles)
         ' An empty folder gives an empty Books array.
         ReDim Books(bfiles.Length - 1)
         Dim format As GreekBibleBook.BibleBookFormat
