@@ -16,23 +16,24 @@ Public Class StudyBibleTests
     End Sub
 
     <Test()> Public Sub StartLoadsLibraryTreeAndBothPanes()
+        Dim splash As New Study.frmSplash
         Dim named As New List(Of String)
-        WhenOpen(Of Study.frmSplash)(Sub() RunStudyBible( _
-            Sub(f)
-                Assert.IsFalse(Application.OpenForms.OfType(Of Study.frmSplash)().Any(Function(s) s.Visible), "the splash is gone")
-                StringAssert.StartsWith("Matthew 1:1" & vbLf & "TR" & vbLf & "1:1 BibloV genesewV Ihsou Cristou uiou Dabid uiou Abraam", f.BibleBrowser1.rtfViewer.Text)
-                StringAssert.Contains(vbLf & "WH" & vbLf, f.BibleBrowser1.rtfViewer.Text)
-                StringAssert.StartsWith("Matthew 1:1" & vbLf & "KJV" & vbLf & "1:1 The book of the generation of Jesus Christ", f.BibleBrowser2.rtfViewer.Text)
-                StringAssert.Contains(vbLf & "ASV" & vbLf, f.BibleBrowser2.rtfViewer.Text)
-                Dim list() As String = File.ReadAllText(Application.StartupPath & "/Data/ReferenceList.txt").Split(";"c)
-                Assert.AreEqual(list, f.BibleBrowser1.lstVerse.Items.Cast(Of String).ToArray())
-                Assert.AreEqual(list, f.BibleBrowser2.lstVerse.Items.Cast(Of String).ToArray())
-                Assert.AreEqual(27, f.treeBible.Nodes.Count)
-                Assert.AreEqual(New String() {"1", "3"}, f.treeBible.Nodes(3).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
-            End Sub), _
-            Sub(splash) AddHandler splash.Label1.TextChanged, Sub() named.Add(splash.Label1.Text))
+        AddHandler splash.Label1.TextChanged, Sub() named.Add(splash.Label1.Text)
+        Dim library As New Study.ReferenceLibrary(splash, New Study.Library(Application.StartupPath & "\Data\Default.xml"))
         Assert.AreEqual(New String() {"Loading Textus Receptus...", "Loading Westcott-Hort...", "Loading Scrivener...", _
-            "Loading King James Version...", "Loading American Standard Version...", "Loading Final Data..."}, named.ToArray())
+            "Loading King James Version...", "Loading American Standard Version...", "Loading Final Data..."}, named.ToArray(), "the splash names each text")
+        RunStudyBible(Sub(f)
+                          Assert.IsFalse(Application.OpenForms.OfType(Of Study.frmSplash)().Any(Function(s) s.Visible), "the splash is gone")
+                          StringAssert.StartsWith("Matthew 1:1" & vbLf & "TR" & vbLf & "1:1 BibloV genesewV Ihsou Cristou uiou Dabid uiou Abraam", f.BibleBrowser1.rtfViewer.Text)
+                          StringAssert.Contains(vbLf & "WH" & vbLf, f.BibleBrowser1.rtfViewer.Text)
+                          StringAssert.StartsWith("Matthew 1:1" & vbLf & "KJV" & vbLf & "1:1 The book of the generation of Jesus Christ", f.BibleBrowser2.rtfViewer.Text)
+                          StringAssert.Contains(vbLf & "ASV" & vbLf, f.BibleBrowser2.rtfViewer.Text)
+                          Dim list() As String = File.ReadAllText(Application.StartupPath & "/Data/ReferenceList.txt").Split(";"c)
+                          Assert.AreEqual(list, f.BibleBrowser1.lstVerse.Items.Cast(Of String).ToArray())
+                          Assert.AreEqual(list, f.BibleBrowser2.lstVerse.Items.Cast(Of String).ToArray())
+                          Assert.AreEqual(27, f.treeBible.Nodes.Count)
+                          Assert.AreEqual(New String() {"1", "3"}, f.treeBible.Nodes(3).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+                      End Sub)
     End Sub
 
     <Test()> Public Sub TreeMovesBothPanes()

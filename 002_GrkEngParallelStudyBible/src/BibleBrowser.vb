@@ -173,6 +173,10 @@ Public Class BibleBrowser
         UpdateNotes(rtfNotes, Me.ParentForm)
     End Sub
 
+    Private Sub toolbarRTF_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles toolbarRTF.ButtonClick
+        RtfToolbarCommand(rtfNotes, e.Button)
+    End Sub
+
     Private Sub btnFirst_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.MouseEnter
         Try
             ' Shows the control's Tag as the tip. A control with no Tag gives no text.

@@ -107,20 +107,53 @@ Module Main
     Public VerseIndex As Integer
 
     ''' <summary>
-    ''' Saves to Notes\&lt;book&gt;x&lt;chapter&gt;x&lt;verse&gt;.rtf using the last UpdateRef
-    ''' position, e.g. 0x1x1.rtf. A missing Notes folder makes SaveFile fail silently under On
-    ''' Error Resume Next.
+    ''' Copies the typed pane's notes into the other pane, then saves them to
+    ''' Notes\&lt;book&gt;x&lt;chapter&gt;x&lt;verse&gt;.rtf using the last UpdateRef position, e.g.
+    ''' 0x1x1.rtf. A missing Notes folder makes SaveFile fail silently under On Error Resume Next.
     ''' </summary>
     Public Sub UpdateNotes(ByVal rtfNotes As RichTextBox, ByVal f As frmMDI)
         On Error Resume Next
-        f.BibleBrowser1.rtfNotes.Rtf = rtfNotes.Rtf
-        f.BibleBrowser2.rtfNotes.Rtf = rtfNotes.Rtf
+        ' Only what is typed is copied and saved, not a pane that is loaded or cleared; and the
+        ' copy raises the other pane's TextChanged, which must not copy back.
+        If NotesCopying Or Not rtfNotes.Modified Then Exit Sub
+        NotesCopying = True
+        If rtfNotes IsNot f.BibleBrowser1.rtfNotes Then f.BibleBrowser1.rtfNotes.Rtf = rtfNotes.Rtf
+        If rtfNotes IsNot f.BibleBrowser2.rtfNotes Then f.BibleBrowser2.rtfNotes.Rtf = rtfNotes.Rtf
+        NotesCopying = False
 
         'save to file
-        Dim rt As New RichTextBox
-        rt.Rtf = rtfNotes.Rtf
-        rt.SaveFile(Application.StartupPath & "\Notes\" & CBook & "x" & CChapter & "x" & CVerse & ".rtf")
+        rtfNotes.SaveFile(Application.StartupPath & "\Notes\" & CBook & "x" & CChapter & "x" & CVerse & ".rtf")
 
+    End Sub
+    Private NotesCopying As Boolean
+
+    ''' <summary>
+    ''' Does what a notes toolbar button's tip says on its RichTextBox; the notes pane and the
+    ''' Notes window share it. Buttons without a tip do nothing.
+    ''' </summary>
+    Public Sub RtfToolbarCommand(ByVal rtf As RichTextBox, ByVal button As ToolBarButton)
+        Select Case button.ToolTipText
+            Case "Copy"
+                rtf.Copy()
+            Case "Cut"
+                rtf.Cut()
+            Case "Paste"
+                rtf.Paste()
+            Case "Undo"
+                rtf.Undo()
+            Case "Redo"
+                rtf.Redo()
+            Case "Font"
+                Dim fd As New FontDialog
+                fd.Font = rtf.SelectionFont
+                If fd.ShowDialog() = DialogResult.OK Then rtf.SelectionFont = fd.Font
+            Case "Left"
+                rtf.SelectionAlignment = HorizontalAlignment.Left
+            Case "Center"
+                rtf.SelectionAlignment = HorizontalAlignment.Center
+            Case "Right"
+                rtf.SelectionAlignment = HorizontalAlignment.Right
+        End Select
     End Sub
 
     ''' <summary>

@@ -93,7 +93,7 @@ Partial Class frmMDI
 
     Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         Dim f As New frmNotes
-        f.MdiParent = Me
+        f.Owner = Me
         f.Show()
     End Sub
 

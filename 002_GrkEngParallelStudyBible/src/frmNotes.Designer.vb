@@ -195,10 +195,10 @@ Partial Class frmNotes
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(432, 309)
+        Me.Controls.Add(Me.rtfNotes)
         Me.Controls.Add(Me.toolbarRTF)
         Me.Controls.Add(Me.Splitter1)
         Me.Controls.Add(Me.treeBible)
-        Me.Controls.Add(Me.rtfNotes)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmNotes"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
