@@ -18,12 +18,11 @@ Module Ui
     ''' <summary>
     ''' Calls start; once a visible T is open and ready, act runs on it and must close it if it is
     ''' modal. A failure in act closes the window and fails the test; a window that never opens
-    ''' fails it too, and after 30 seconds any modal window left open is closed.
+    ''' fails it too.
     ''' </summary>
     Sub WhenOpen(Of T As Form)(ByVal start As Action, ByVal act As Action(Of T), Optional ByVal ready As Func(Of T, Boolean) = Nothing)
         Dim failure As Exception = Nothing
         Dim found As Boolean = False
-        Dim started As Date = Date.Now
         Dim tmr As New Timer()
         tmr.Interval = 1
         AddHandler tmr.Tick, Sub()
@@ -40,12 +39,6 @@ Module Ui
                                          Exit Sub
                                      End If
                                  Next
-                                 If (Date.Now - started).TotalSeconds > 30 Then
-                                     tmr.Stop()
-                                     For Each f As Form In New ArrayList(Application.OpenForms)
-                                         If f.Modal Then f.Close()
-                                     Next
-                                 End If
                              End Sub
         tmr.Start()
         start()
@@ -73,5 +66,19 @@ Module Ui
     Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
         target.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {e})
     End Sub
+
+    ''' <summary>
+    ''' Clicks the button of a window, or of a panel in it, that bears the given text.
+    ''' </summary>
+    Function ClickButton(ByVal parent As Control, ByVal text As String) As Boolean
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then
+                CType(c, Button).PerformClick()
+                Return True
+            End If
+            If ClickButton(c, text) Then Return True
+        Next
+        Return False
+    End Function
 
 End Module

@@ -12,7 +12,7 @@ Public Class frmLibraryBrowser
 
     ''' <summary>
     ''' The folder is appended directly to StartupPath, so it needs a leading separator such as
-    ''' "\Notes"; that prefix is stripped from each name shown.
+    ''' "\Notes"; each file is shown by its name alone.
     ''' </summary>
     Public Sub ListFiles(ByVal folder As String, ByVal pattern As String)
         Dim files() As String, FilesList As String
@@ -22,7 +22,7 @@ Public Class frmLibraryBrowser
 
         Me.lstLibraries.Items.Clear()
         For Each FilesList In Files
-            Me.lstLibraries.Items.Add(FilesList.Replace(Application.StartupPath & folder, ""))
+            Me.lstLibraries.Items.Add(IO.Path.GetFileName(FilesList))
         Next
 
     End Sub

@@ -72,7 +72,7 @@ Public Class frmLibraryManager
                ' The start folder is stored as the "#app.path" token, so entries under it stay
                ' relative to the program's own folder.
                fileName = fileName.Replace(Application.StartupPath, "#app.path")
-               Dim halfParse() As String = fileName.Split(New Char() {"\"c}) 'Parse file by "\"
+               Dim halfParse() As String = fileName.Split(New Char() {"\"c, "/"c}) 'Parse file by "\" or "/"
                Dim finalParse() As String = halfParse(halfParse.Length - 1).Split(New Char() {"."c}) 'Parse ending filename by "."
                ' The array slots follow the column order set up in NewLibrary. For example, with
                ' start folder C:\App, the file C:\App\Texts\kjv.txt gives Path "#app.path\Texts\",
@@ -109,7 +109,7 @@ Public Class frmLibraryManager
             If Folder.EndsWith("\") Then
                Folder = Folder.Remove(Folder.Length - 1, 1)
             End If
-            Dim halfParse() As String = Folder.Split(New Char() {"\"c}) 'Parse file by "\"
+            Dim halfParse() As String = Folder.Split(New Char() {"\"c, "/"c}) 'Parse file by "\" or "/"
             Dim myNewRow() As String = New String(6) {}
             myNewRow(3) = ""
             myNewRow(2) = Folder
