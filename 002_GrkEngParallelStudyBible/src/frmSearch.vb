@@ -23,20 +23,20 @@ Partial Class frmSearch
         Dim intLoop As Integer
         For intLoop = 0 To strBibles.Length - 1
             ' For example, "<StartupPath>\Data\Name.xml" becomes "Name".
-            strBibles(intLoop) = strBibles(intLoop).Replace((Application.StartupPath & "\Data\"), "")
+            strBibles(intLoop) = IO.Path.GetFileName(strBibles(intLoop))
             strBibles(intLoop) = strBibles(intLoop).Replace(".xml", "")
         Next
 
         ' Lists every file, but only a .txt extension is removed from the shown names.
         strComms = System.IO.Directory.GetFiles(Application.StartupPath & "\References\")
         For intLoop = 0 To strComms.Length - 1
-            strComms(intLoop) = strComms(intLoop).Replace((Application.StartupPath & "\References\"), "")
+            strComms(intLoop) = IO.Path.GetFileName(strComms(intLoop))
             strComms(intLoop) = strComms(intLoop).Replace(".txt", "")
         Next
 
         strRefs = System.IO.Directory.GetDirectories(Application.StartupPath & "\References\")
         For intLoop = 0 To strRefs.Length - 1
-            strRefs(intLoop) = strRefs(intLoop).Replace((Application.StartupPath & "\References\"), "")
+            strRefs(intLoop) = IO.Path.GetFileName(strRefs(intLoop))
         Next
 
         cmboFindIn.Items.Clear()
@@ -55,7 +55,7 @@ Partial Class frmSearch
         If Not strRanges Is Nothing Then
             If strRanges.Length > 0 Then
                 For I = 0 To strRanges.Length - 1
-                    strRanges(I) = strRanges(I).Replace((Application.StartupPath & "\Data\Ranges\"), "")
+                    strRanges(I) = IO.Path.GetFileName(strRanges(I))
                     strRanges(I) = strRanges(I).Replace(".txt", "")
                 Next
 
@@ -80,6 +80,46 @@ Partial Class frmSearch
         If strPreset <> "Custom" And strPreset <> "" Then
             rtfRangeCode.LoadFile(Application.StartupPath & "\Data\Ranges\" & strPreset & ".txt", RichTextBoxStreamType.PlainText)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Looks for the words of the search box in every verse of the library's English texts and
+    ''' lists each matching verse, ranked in the order found, in a results window. All words and
+    ''' Any words look for each word alone, Exact phrase for the whole text as typed.
+    ''' </summary>
+    Private Sub btnBasicSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBasicSearch.Click
+        Dim words() As String = cmboSearch.Text.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+        If words.Length = 0 Then Exit Sub
+        If opExactPhrase.Checked Then words = New String() {cmboSearch.Text.Trim()}
+        Dim compare As CompareMethod = CompareMethod.Text
+        If chkCaseSensative.Checked Then compare = CompareMethod.Binary
+
+        Dim results As New frmSearchResults
+        Dim verseText As String
+        Dim found As Integer
+        For Each bible As EnglishBible In ReferenceLib.EngBibles
+            For Each verse As EnglishBible.refpoint In bible.reference
+                If verse.Verse Is Nothing Then Exit For
+                ' GetVerse gives "3:16 For God..."; the text follows the first space.
+                verseText = bible.GetVerse(verse.Verse, 0)
+                If verseText Is Nothing Then Continue For
+                verseText = verseText.Substring(verseText.IndexOf(" ") + 1)
+                found = 0
+                For Each word As String In words
+                    If InStr(verseText, word, compare) <> 0 Then found += 1
+                Next
+                If found = words.Length OrElse (opAnyWord.Checked AndAlso found > 0) Then
+                    results.listviewResults.Items.Add(CStr(results.listviewResults.Items.Count + 1)).SubItems.AddRange(New String() {verseText, verse.Verse, bible.Title})
+                End If
+            Next
+        Next
+        results.panelResults.Visible = True
+        results.Show()
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Me.Close()
     End Sub
 
 End Class
