@@ -62,13 +62,23 @@ Public Class LibraryTests
                                           End Sub)
                                       Dim table As DataTable = CType(manager.datagridLibrary.DataSource, DataSet).Tables(0)
                                       Assert.AreEqual(rows, table.Rows.Cast(Of DataRow).Select(AddressOf Cells).ToArray())
-                                      ' An edited cell makes Close ask to save; Cancel keeps the window.
+                                      Assert.AreEqual("MyLib - Library Manager", manager.Text)
+                                      ' Save writes the opened library under its own name, without asking for one.
                                       table.Rows(0)(1) = "KJV"
                                       manager.datagridLibrary.CurrentCell = New DataGridCell(1, 1)
-                                      WhenOpen(Of Form)(Sub() manager.Close(), Sub(d) ClickButton(d, "Cancel"), AddressOf IsDialog)
+                                      manager.mnuFileSave.PerformClick()
+                                      StringAssert.Contains("<ShortName>KJV</ShortName>", File.ReadAllText(saved))
+                                      ' An edited cell makes File > Close ask to save; Cancel keeps the window.
+                                      table.Rows(0)(1) = "King James"
+                                      manager.datagridLibrary.CurrentCell = New DataGridCell(0, 1)
+                                      WhenOpen(Of Form)(Sub() manager.mnuFileClose.PerformClick(), Sub(d) ClickButton(d, "Cancel"), AddressOf IsDialog)
                                       Assert.IsTrue(manager.Visible, "Cancel keeps the window")
-                                      WhenOpen(Of Form)(Sub() manager.Close(), Sub(d) ClickButton(d, "No"), AddressOf IsDialog)
+                                      WhenOpen(Of Form)(Sub() manager.mnuFileClose.PerformClick(), Sub(d) ClickButton(d, "No"), AddressOf IsDialog)
                                   End Sub)
+                              ' The manager's dialog has ended, so the main window works again.
+                              f.treeBible.SelectedNode = f.treeBible.Nodes(3)
+                              Pump()
+                              StringAssert.StartsWith("John 1:1" & vbLf, f.BibleBrowser1.rtfViewer.Text)
                           End Sub)
         Finally
             File.Delete(saved)

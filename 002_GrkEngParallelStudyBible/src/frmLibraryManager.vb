@@ -163,6 +163,9 @@ Public Class frmLibraryManager
                .btnOK.Text = "&Open"
                .btnCancel.Text = "&Cancel"
                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
+                  ' NewLibrary resets DataSetName, and the empty schema must exist before ReadXml
+                  ' fills it, so it runs before the opened name is set.
+                  NewLibrary()
                   DataSetName = .txtFilename.Text.Replace(".xml", "")
                   Me.Text = DataSetName & " - Library Manager"
                   'OPEN IT!!!
@@ -172,9 +175,6 @@ Public Class frmLibraryManager
                   If path.ToLower().EndsWith(".xml") = False Then
                      path = path & ".xml"
                   End If
-                  ' The path is built before this call because NewLibrary resets DataSetName, and
-                  ' the empty schema must exist before ReadXml fills it.
-                  NewLibrary()
                   LibDataSet.BeginInit()
                   LibDataSet.ReadXml(path)
                   LibDataSet.EndInit()
@@ -246,7 +246,7 @@ Public Class frmLibraryManager
    End Sub
 
    Private Sub mnuFileClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileClose.Click
-      Me.Dispose()
+      Me.Close()
    End Sub
 
    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
