@@ -179,12 +179,23 @@ Public Class StudyBibleTests
         Dim refs As New Study.ReferenceObj
         refs.NumberOfRefs = 0
         StringAssert.Contains("\f0 TR\f1\line " & Matthew1v2, New Study.CodeWriter().WriteCode(refs))
+        ' Shown numbers and parsing codes keep the space after each number.
+        Const Shown As String = "1:2 Abraam 11 N-PRI egennhsen 1080 V-AAI-3S ton 3588 T-ASM Isaak"
+        Study.Main.GreekNumbers = True
+        Study.Main.Parsing = True
+        StringAssert.Contains(Shown, New Study.CodeWriter().WriteCode(refs))
         Greek_Comparison_Bible.Main.ReferenceLib = New Greek_Comparison_Bible.ReferenceLibrary
         Greek_Comparison_Bible.Main.UpdateRef(0, 1, 2, New Greek_Comparison_Bible.frmMDI)
         Dim comparisonRefs As New Greek_Comparison_Bible.ReferenceObj
         comparisonRefs.NumberOfRefs = 0
         comparisonRefs.Refs(0) = 1
         StringAssert.Contains("\f0 TR\f1\line " & Matthew1v2, New Greek_Comparison_Bible.BibleBrowser().WriteCode(Greek_Comparison_Bible.frmBrowser.BrowserLanguageStyle.Greek, comparisonRefs))
+        Greek_Comparison_Bible.Main.GreekNumbers = True
+        Greek_Comparison_Bible.Main.Parsing = True
+        Dim shownText As String = New Greek_Comparison_Bible.BibleBrowser().WriteCode(Greek_Comparison_Bible.frmBrowser.BrowserLanguageStyle.Greek, comparisonRefs)
+        Greek_Comparison_Bible.Main.GreekNumbers = False
+        Greek_Comparison_Bible.Main.Parsing = False
+        StringAssert.Contains(Shown, shownText)
     End Sub
 
 End Class

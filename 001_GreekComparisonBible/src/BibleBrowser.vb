@@ -70,8 +70,12 @@ Public Class BibleBrowser
                 If Char.IsNumber(tempRawStr(i)(j)) Then
                     If GreekNumbers = False Then
                         ' Digits in the first six characters (the leading reference) are kept;
-                        ' later digits are dropped.
+                        ' later digits are dropped. A dropped number that follows a space
+                        ' swallows the next space, so removing it leaves a single gap.
                         If j > 5 Then
+                            If tempRawStr(i)(j - 1) = " "c Then
+                                foundnumber = True
+                            End If
                             Continue For
                         End If
                         If Parsing = False Then
@@ -82,13 +86,6 @@ Public Class BibleBrowser
                             tmpstr(i) &= tempRawStr(i)(j)
                         End If
                     Else
-                        If j > 5 Then
-                            ' A number that follows a space swallows the next space, so removing
-                            ' it leaves a single gap.
-                            If tempRawStr(i)(j - 1) = " "c Then
-                                foundnumber = True
-                            End If
-                        End If
                         If Parsing = False Then
                             If open = False Then
                                 tmpstr(i) &= tempRawStr(i)(j)

@@ -32,6 +32,7 @@ Public Class frmBrowser
             LanguageStyle = from.LanguageStyle
             DoUpdate = True
         End If
+        from.Dispose()
     End Sub
 
     Private Sub frmBrowser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load

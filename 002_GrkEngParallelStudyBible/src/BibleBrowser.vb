@@ -159,6 +159,7 @@ Public Class BibleBrowser
             RefObj = RefSel.RefObj
             DoUpdate = True
         End If
+        RefSel.Dispose()
     End Sub
 
     Private Sub btnAddNote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddNote.Click

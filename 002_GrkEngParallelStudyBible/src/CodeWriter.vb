@@ -92,6 +92,11 @@ Public Class CodeWriter
             If Char.IsNumber(OriginalBodyText.Chars(counter)) Then
                 If Not GreekNumbers Then
                     If counter > 5 Then
+                        ' A dropped number that follows a space sets lastSpace, so the next space
+                        ' is dropped and no double gap is left where the number sat.
+                        If OriginalBodyText(counter - 1) = " "c Then
+                            lastSpace = True
+                        End If
                     ElseIf Parsing Then
                         CleanBodyText = CleanBodyText & OriginalBodyText(counter)
                     Else
@@ -100,13 +105,6 @@ Public Class CodeWriter
                         End If
                     End If
                 Else
-                    ' A number that follows a space sets lastSpace, so the next space is dropped
-                    ' and no double gap is left where the number sat.
-                    If counter > 5 Then
-                        If OriginalBodyText(counter - 1) = " "c Then
-                            lastSpace = True
-                        End If
-                    End If
                     If Parsing Then
                         CleanBodyText = CleanBodyText & OriginalBodyText(counter)
                     Else
