@@ -73,6 +73,16 @@ Public Class LibraryTests
                                       manager.datagridLibrary.CurrentCell = New DataGridCell(0, 1)
                                       WhenOpen(Of Form)(Sub() manager.mnuFileClose.PerformClick(), Sub(d) ClickButton(d, "Cancel"), AddressOf IsDialog)
                                       Assert.IsTrue(manager.Visible, "Cancel keeps the window")
+                                      ' The toolbar's New asks too; after No, the next New empties the library.
+                                      Dim toolbarNew As New ToolBarButtonClickEventArgs(manager.tbbuttonNew)
+                                      WhenOpen(Of Form)(Sub() Raise(manager.toolbarMain, "OnButtonClick", toolbarNew), Sub(d) ClickButton(d, "No"), AddressOf IsDialog)
+                                      Raise(manager.toolbarMain, "OnButtonClick", toolbarNew)
+                                      Assert.AreEqual("Untitled - Library Manager", manager.Text)
+                                      ' Yes to saving a new library, then Cancel in Save As, keeps the window.
+                                      InsertRows(manager)
+                                      WhenOpen(Of Study.frmLibraryBrowser)(Sub() WhenOpen(Of Form)(Sub() manager.mnuFileClose.PerformClick(), Sub(d) ClickButton(d, "Yes"), AddressOf IsDialog), _
+                                                                           Sub(browser) browser.btnCancel.PerformClick())
+                                      Assert.IsTrue(manager.Visible, "nothing was saved")
                                       WhenOpen(Of Form)(Sub() manager.mnuFileClose.PerformClick(), Sub(d) ClickButton(d, "No"), AddressOf IsDialog)
                                   End Sub)
                               ' The manager's dialog has ended, so the main window works again.

@@ -47,7 +47,7 @@ Public Class frmLibraryManager
       ' Insert 3), so reordering imgListMain or changing those indexes changes which action runs.
       Select Case e.Button.ImageIndex
          Case 2 'New button clicked
-            NewLibrary()
+            mnuFileNew_Click(sender, e)
          Case 1 'Open button clicked
             open()
          Case 0 'Save button clicked
@@ -126,7 +126,8 @@ Public Class frmLibraryManager
       End Try
    End Sub
    Private Sub mnuFileNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileNew.Click
-      ' While changes are unsaved, this only asks about saving, so New must be chosen again.
+      ' While changes are unsaved, this only asks about saving (No discards them), so New must be
+      ' chosen again.
       If NeedSaving Then
          AskForSave()
       Else
@@ -135,8 +136,9 @@ Public Class frmLibraryManager
    End Sub
    Private Sub frmLibraryManager_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
       If NeedSaving Then
-         ' Only Cancel keeps the form open. Yes saves first and No discards the changes.
-         If AskForSave() = MsgBoxResult.Cancel Then
+         ' Cancel, or a Yes whose save did not happen, keeps the form open. No discards the
+         ' changes.
+         If AskForSave() = MsgBoxResult.Cancel OrElse NeedSaving Then
             e.Cancel = True
          End If
       End If
@@ -150,8 +152,8 @@ Public Class frmLibraryManager
       End If
    End Sub
    Public Sub open()
-      ' While changes are unsaved, this only asks about saving and does not show the browser, so
-      ' Open must be chosen again.
+      ' While changes are unsaved, this only asks about saving (No discards them) and does not
+      ' show the browser, so Open must be chosen again.
       If NeedSaving Then
          AskForSave()
       Else
@@ -181,6 +183,7 @@ Public Class frmLibraryManager
                   NeedSaving = False
                End If
             End With
+            myLibraryBrowser.Dispose()
          Catch ex As Exception
             MsgBox("Unable to open " & DataSetName & ".", MsgBoxStyle.Critical)
          End Try
@@ -223,12 +226,15 @@ Public Class frmLibraryManager
             Save()
          End If
       End With
+      myLibraryBrowser.Dispose()
    End Sub
    Public Function AskForSave() As MsgBoxResult
       Dim question As MsgBoxResult = MsgBox("Would you like to save " & DataSetName & "?", _
       MsgBoxStyle.Question Or MsgBoxStyle.YesNoCancel)
       If question = MsgBoxResult.Yes Then
          Save()
+      ElseIf question = MsgBoxResult.No Then
+         NeedSaving = False
       End If
       Return question
    End Function
