@@ -49,6 +49,7 @@ Public Class NotesTests
                               f.MenuItem10.PerformClick()
                               Dim notes As Study.frmNotes = Application.OpenForms.OfType(Of Study.frmNotes)().Last()
                               Assert.AreSame(f, notes.Owner)
+                              Assert.GreaterOrEqual(notes.rtfNotes.Left, notes.treeBible.Right, "the editor lies beside the tree")
                               Dim john As TreeNode = notes.treeBible.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "John")
                               Assert.AreEqual("3:16", john.Nodes(0).Text)
                               notes.treeBible.SelectedNode = john.Nodes(0)

@@ -22,18 +22,27 @@ Public Class StudyBibleTests
         Dim library As New Study.ReferenceLibrary(splash, New Study.Library(Application.StartupPath & "\Data\Default.xml"))
         Assert.AreEqual(New String() {"Loading Textus Receptus...", "Loading Westcott-Hort...", "Loading Scrivener...", _
             "Loading King James Version...", "Loading American Standard Version...", "Loading Final Data..."}, named.ToArray(), "the splash names each text")
-        RunStudyBible(Sub(f)
-                          Assert.IsFalse(Application.OpenForms.OfType(Of Study.frmSplash)().Any(Function(s) s.Visible), "the splash is gone")
-                          StringAssert.StartsWith("Matthew 1:1" & vbLf & "TR" & vbLf & "1:1 BibloV genesewV Ihsou Cristou uiou Dabid uiou Abraam", f.BibleBrowser1.rtfViewer.Text)
-                          StringAssert.Contains(vbLf & "WH" & vbLf, f.BibleBrowser1.rtfViewer.Text)
-                          StringAssert.StartsWith("Matthew 1:1" & vbLf & "KJV" & vbLf & "1:1 The book of the generation of Jesus Christ", f.BibleBrowser2.rtfViewer.Text)
-                          StringAssert.Contains(vbLf & "ASV" & vbLf, f.BibleBrowser2.rtfViewer.Text)
-                          Dim list() As String = File.ReadAllText(Application.StartupPath & "/Data/ReferenceList.txt").Split(";"c)
-                          Assert.AreEqual(list, f.BibleBrowser1.lstVerse.Items.Cast(Of String).ToArray())
-                          Assert.AreEqual(list, f.BibleBrowser2.lstVerse.Items.Cast(Of String).ToArray())
-                          Assert.AreEqual(27, f.treeBible.Nodes.Count)
-                          Assert.AreEqual(New String() {"1", "3"}, f.treeBible.Nodes(3).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
-                      End Sub)
+        ' 1 John in the verse list adds its chapter under 1 John alone, not under John.
+        Dim listFile As String = Application.StartupPath & "/Data/ReferenceList.txt"
+        Dim shipped As String = File.ReadAllText(listFile)
+        File.WriteAllText(listFile, shipped & ";1 John 1:9")
+        Try
+            RunStudyBible(Sub(f)
+                              Assert.IsFalse(Application.OpenForms.OfType(Of Study.frmSplash)().Any(Function(s) s.Visible), "the splash is gone")
+                              StringAssert.StartsWith("Matthew 1:1" & vbLf & "TR" & vbLf & "1:1 BibloV genesewV Ihsou Cristou uiou Dabid uiou Abraam", f.BibleBrowser1.rtfViewer.Text)
+                              StringAssert.Contains(vbLf & "WH" & vbLf, f.BibleBrowser1.rtfViewer.Text)
+                              StringAssert.StartsWith("Matthew 1:1" & vbLf & "KJV" & vbLf & "1:1 The book of the generation of Jesus Christ", f.BibleBrowser2.rtfViewer.Text)
+                              StringAssert.Contains(vbLf & "ASV" & vbLf, f.BibleBrowser2.rtfViewer.Text)
+                              Dim list() As String = File.ReadAllText(Application.StartupPath & "/Data/ReferenceList.txt").Split(";"c)
+                              Assert.AreEqual(list, f.BibleBrowser1.lstVerse.Items.Cast(Of String).ToArray())
+                              Assert.AreEqual(list, f.BibleBrowser2.lstVerse.Items.Cast(Of String).ToArray())
+                              Assert.AreEqual(27, f.treeBible.Nodes.Count)
+                              Assert.AreEqual(New String() {"1", "3"}, f.treeBible.Nodes(3).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+                              Assert.AreEqual(New String() {"1"}, f.treeBible.Nodes(22).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+                          End Sub)
+        Finally
+            File.WriteAllText(listFile, shipped)
+        End Try
     End Sub
 
     <Test()> Public Sub TreeMovesBothPanes()

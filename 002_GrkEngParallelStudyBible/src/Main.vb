@@ -60,14 +60,14 @@ Module Main
         Dim loadspl(0) As Char
         Dim loadline() As String
         loadspl(0) = ":"
-        ' A verse belongs to a book when it contains the name. "Romans 8:28" becomes "8:28",
-        ' so the chapter is 8. A child node is added whenever the chapter changes, so the list
-        ' must be grouped by chapter.
+        ' A verse belongs to a book when it starts with the name, so "1 John 1:9" is not John's.
+        ' "Romans 8:28" becomes "8:28", so the chapter is 8. A child node is added whenever the
+        ' chapter changes, so the list must be grouped by chapter.
         For Each book As String In BooksOfBible
             BookNode = New TreeNode(book, 0, 1)
             chnum = 0
             For Each verse As String In ReferenceLib.ScriptureVerses
-                If InStr(verse, book, CompareMethod.Text) Then
+                If InStr(verse, book, CompareMethod.Text) = 1 Then
                     verse = verse.Replace(book, "")
                     verse = verse.Replace(" ", "")
                     loadline = verse.Split(loadspl)
