@@ -43,7 +43,7 @@ Public Class CodeWriter
             SR.Close()
             SR = Nothing
             ' The file's text goes into the RTF unchanged, so it must already be RTF-safe.
-            GenerateNotes = "/p " & ReturnString
+            GenerateNotes = "\par " & ReturnString
             Exit Function
         End If
         GenerateNotes = ""

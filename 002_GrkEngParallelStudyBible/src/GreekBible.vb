@@ -66,6 +66,7 @@ Public Class GreekBibleBook
             End If
             LoVerse = LoVerse + 1
         Loop Until LoVerse > HiVerse
+        fstr.Close()
         Return loc
     End Function
 

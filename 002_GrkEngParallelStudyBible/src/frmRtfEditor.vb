@@ -41,6 +41,7 @@ Public Class frmRtfEditor
             If ask <> MsgBoxResult.Cancel Then
                 rtfEditor.Clear()
                 DocTitle = "Untitled Document"
+                NeedsSaving = False
             Else
                 Exit Sub
             End If
@@ -95,12 +96,12 @@ Public Class frmRtfEditor
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub frmRtfEditor_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         If NeedsSaving = True Then
-            AskForSaving()
+            If AskForSaving() = MsgBoxResult.Cancel Then e.Cancel = True
         End If
     End Sub
 

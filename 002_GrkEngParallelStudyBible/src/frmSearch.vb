@@ -50,7 +50,7 @@ Partial Class frmSearch
         cmboFindIn.SelectedIndex = 0
         lstLanguages.SelectedIndex = 0
 
-        strRanges = System.IO.Directory.GetFiles(Application.StartupPath & "\Data\Ranges")
+        strRanges = System.IO.Directory.GetFiles(Application.StartupPath & "\Data\Ranges", "*.txt")
 
         If Not strRanges Is Nothing Then
             If strRanges.Length > 0 Then
