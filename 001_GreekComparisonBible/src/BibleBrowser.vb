@@ -30,18 +30,18 @@ Public Class BibleBrowser
 
     Private Function GenerateEnglishBodyText(ByVal refobj As ReferenceObj) As String
         On Error Resume Next
-        Dim IGrk As Integer
+        Dim i As Integer
         Dim tempstr(), Retval, Reference As String
         ' Must match the "Book chapter:verse" form that EnglishBible builds for each file line.
         Reference = BooksOfBible(CBook) & " " & CChapter & ":" & CVerse
         ReDim tempstr(refobj.NumberOfRefs)
         ' NumberOfRefs is the last index, not a count; 1 means two translations.
-        For IGrk = 0 To refobj.NumberOfRefs
-            tempstr(IGrk) = "\f1 " & ReferenceLib.EngBibles(refobj.Refs(IGrk)).Title & "\f0\line " & _
-                            ReferenceLib.EngBibles(refobj.Refs(IGrk)).GetVerse(Reference, CBook)
+        For i = 0 To refobj.NumberOfRefs
+            tempstr(i) = "\f1 " & ReferenceLib.EngBibles(refobj.Refs(i)).Title & "\f0\line " & _
+                         ReferenceLib.EngBibles(refobj.Refs(i)).GetVerse(Reference, CBook)
         Next
-        For IGrk = 0 To refobj.NumberOfRefs
-            Retval = Retval & tempstr(IGrk) & "\par "
+        For i = 0 To refobj.NumberOfRefs
+            Retval = Retval & tempstr(i) & "\par "
         Next
         Return Retval
     End Function

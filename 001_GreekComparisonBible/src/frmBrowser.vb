@@ -23,16 +23,16 @@ Public Class frmBrowser
         rtfViewer.Rtf = BB.WriteCode(LanguageStyle, RefObj)
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim from As New frmRefs
-        from.RefObj = RefObj
-        from.LanguageStyle = LanguageStyle
+        Dim RefSel As New frmRefs
+        RefSel.RefObj = RefObj
+        RefSel.LanguageStyle = LanguageStyle
         ' Accepting the dialog only sets DoUpdate; Timer1 redraws the viewer on its next tick.
-        If from.ShowDialog = DialogResult.OK Then
-            RefObj = from.RefObj
-            LanguageStyle = from.LanguageStyle
+        If RefSel.ShowDialog = DialogResult.OK Then
+            RefObj = RefSel.RefObj
+            LanguageStyle = RefSel.LanguageStyle
             DoUpdate = True
         End If
-        from.Dispose()
+        RefSel.Dispose()
     End Sub
 
     Private Sub frmBrowser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -52,27 +52,27 @@ Public Class frmBrowser
     Private Sub GoToReference()
         ' With On Error Resume Next, a failing parse step is skipped and the next line runs.
         On Error Resume Next
-        Dim Books() As String
+        Dim Words() As String
         Dim ChpAVerse() As String
         Dim BookID As Integer
         Dim Verse, Chapter As Integer
-        Dim ComStr As String
+        Dim BookRef As String
         Dim i As Integer
         Dim Splitter() As Char = {" "c}
         ' A leading digit marks a numbered book such as "1 John 3:16", so the name spans two words
         ' and chapter:verse is the third.
         If Char.IsNumber(lstVerse.Text.Chars(0)) Then
-            Books = lstVerse.Text.Split(Splitter)
-            ComStr = Books(0) & " " & Books(1)
+            Words = lstVerse.Text.Split(Splitter)
+            BookRef = Words(0) & " " & Words(1)
         Else
-            Books = lstVerse.Text.Split(Splitter)
-            ComStr = Books(0)
+            Words = lstVerse.Text.Split(Splitter)
+            BookRef = Words(0)
         End If
         ''Find out the bookID
         For i = 0 To BooksOfBible.Length - 1
             ' Case-insensitive substring match; the first book containing the text wins, and
             ' BookID stays 0 when none matches.
-            If InStr(BooksOfBible(i), ComStr, CompareMethod.Text) <> 0 Then
+            If InStr(BooksOfBible(i), BookRef, CompareMethod.Text) <> 0 Then
                 BookID = i
                 Exit For
             End If
@@ -80,9 +80,9 @@ Public Class frmBrowser
         Dim Splitter2() As Char = {":"c}
 
         If Char.IsNumber(lstVerse.Text.Chars(0)) Then
-            ChpAVerse = Books(2).Split(Splitter2)
+            ChpAVerse = Words(2).Split(Splitter2)
         Else
-            ChpAVerse = Books(1).Split(Splitter2)
+            ChpAVerse = Words(1).Split(Splitter2)
         End If
         ' "3:16" gives chapter 3, verse 16.
         Chapter = CInt(ChpAVerse(0))

@@ -52,15 +52,15 @@ Public Class BibleBrowser
         Dim Book1 As String
         Dim BookRef As String
         Dim Trailer As String
-        Dim myArr As String()
-        Dim myArry As String()
+        Dim Words As String()
+        Dim ChapterVerse As String()
         Dim LoopVar As Integer
         If Char.IsNumber(lstVerse.Text.Chars(0)) = True Then
-            myArr = Split(lstVerse.Text, " ")
-            BookRef = myArr(0) & " " & myArr(1)
+            Words = Split(lstVerse.Text, " ")
+            BookRef = Words(0) & " " & Words(1)
         Else
-            myArr = Split(lstVerse.Text, " ")
-            BookRef = myArr(0)
+            Words = Split(lstVerse.Text, " ")
+            BookRef = Words(0)
         End If
 
         ' The first BooksOfBible entry that contains the typed name, ignoring case, wins, so a
@@ -72,14 +72,14 @@ Public Class BibleBrowser
             End If
         Next
         If Char.IsNumber(lstVerse.Text.Chars(0)) = True Then
-            myArry = Split(myArr(2), ":")
+            ChapterVerse = Split(Words(2), ":")
         Else
-            myArry = Split(myArr(1), ":")
+            ChapterVerse = Split(Words(1), ":")
         End If
         ' The string parts are converted to Integer implicitly. A part that fails to convert
         ' leaves the value at 0, and the checks below raise it to 1.
-        Chapter = myArry(0)
-        Verse = myArry(1)
+        Chapter = ChapterVerse(0)
+        Verse = ChapterVerse(1)
         If Verse <= 0 Then Verse = 1
         If Chapter <= 0 Then Chapter = 1
         UpdateRef(Book, Chapter, Verse, Me.ParentForm, 0, 0)

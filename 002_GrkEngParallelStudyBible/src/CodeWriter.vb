@@ -71,8 +71,8 @@ Public Class CodeWriter
         ' If the lookup throws, tempstring stays Nothing and the block is only "\par ".
         On Error Resume Next
 
-        Dim CurrentVerseReference_ = BooksOfBible(CBook) & " " & CChapter & ":" & CVerse
-        tempstring = "\f0 " & ReferenceLib.EngBibles(refobj.Refs(index)).Title & "\f0\line " & ReferenceLib.EngBibles(refobj.Refs(index)).GetVerse(CurrentVerseReference_, CBook)
+        Dim CurrentVerseReference = BooksOfBible(CBook) & " " & CChapter & ":" & CVerse
+        tempstring = "\f0 " & ReferenceLib.EngBibles(refobj.Refs(index)).Title & "\f0\line " & ReferenceLib.EngBibles(refobj.Refs(index)).GetVerse(CurrentVerseReference, CBook)
         tempstring = tempstring & "\par "
         GenerateEnglishBodyText = tempstring
     End Function

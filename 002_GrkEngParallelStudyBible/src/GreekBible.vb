@@ -40,34 +40,33 @@ Public Class GreekBibleBook
     ''' Reads the file again from the top and joins lines lo to hi with no separator. A pair
     ''' that was never stored is Nothing, so Split raises.
     ''' </summary>
-    Public Function GetReference(ByVal Chapter As Integer, ByVal Verse As Integer)
-        'returns object as string array where count of array = verses
-        Dim LoVerse As Integer
-        Dim HiVerse As Long
+    Public Function GetReference(ByVal Chapter As Integer, ByVal Verse As Integer) As String
+        Dim CurLine As Integer
+        Dim Hi As Long
 
-        Dim sLo As String()
+        Dim LoHi As String()
 
-        ' "12x15" gives Lo 12 and HiVerse 15.
-        sLo = Reference(Chapter, Verse).Split("x")
+        ' "12x15" gives Lo 12 and Hi 15.
+        LoHi = Reference(Chapter, Verse).Split("x")
         Dim Lo As Long
-        Lo = CLng(sLo(0))
-        HiVerse = CLng(sLo(1))
+        Lo = CLng(LoHi(0))
+        Hi = CLng(LoHi(1))
 
-        Dim loc As String
+        Dim VerseText As String
         Dim fstr As New StreamReader(FullPath)
         fstr.BaseStream.Seek(0, SeekOrigin.Begin)
         Dim strLine As String
-        loc = ""
-        ' LoVerse counts lines from zero; lines before Lo are read and dropped.
+        VerseText = ""
+        ' CurLine counts lines from zero; lines before Lo are read and dropped.
         Do
             strLine = fstr.ReadLine()
-            If LoVerse >= Lo And LoVerse <= HiVerse Then
-                loc = loc + strLine
+            If CurLine >= Lo And CurLine <= Hi Then
+                VerseText = VerseText + strLine
             End If
-            LoVerse = LoVerse + 1
-        Loop Until LoVerse > HiVerse
+            CurLine = CurLine + 1
+        Loop Until CurLine > Hi
         fstr.Close()
-        Return loc
+        Return VerseText
     End Function
 
     ''' <summary>

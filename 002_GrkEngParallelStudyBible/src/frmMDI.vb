@@ -82,8 +82,8 @@ Partial Class frmMDI
 
     Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem17.Click
         On Error Resume Next
-        Dim Library As New frmLibraryManager
-        Library.ShowDialog()
+        Dim f As New frmLibraryManager
+        f.ShowDialog()
     End Sub
 
 

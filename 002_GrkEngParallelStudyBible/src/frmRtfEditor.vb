@@ -21,17 +21,17 @@ Public Class frmRtfEditor
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim test As MsgBoxResult
-        test = MsgBox("Open a new window?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
-        If test = MsgBoxResult.Cancel Then
+        Dim answer As MsgBoxResult
+        answer = MsgBox("Open a new window?", MsgBoxStyle.YesNoCancel Or MsgBoxStyle.Question)
+        If answer = MsgBoxResult.Cancel Then
             Exit Sub
-        ElseIf test = MsgBoxResult.Yes Then
-            Dim Form As New frmRtfEditor()
+        ElseIf answer = MsgBoxResult.Yes Then
+            Dim newEditor As New frmRtfEditor()
             ' The same MDI parent keeps the new editor inside the main window.
-            Form.MdiParent = Me.MdiParent
-            Form.rtfEditor.Rtf = ""
-            Form.Show()
-        ElseIf test = MsgBoxResult.No Then
+            newEditor.MdiParent = Me.MdiParent
+            newEditor.rtfEditor.Rtf = ""
+            newEditor.Show()
+        ElseIf answer = MsgBoxResult.No Then
             ' Starting as Ok lets the window be cleared without a prompt when nothing is unsaved.
             Dim ask As MsgBoxResult = MsgBoxResult.Ok
             If NeedsSaving = True Then
