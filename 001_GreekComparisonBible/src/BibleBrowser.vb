@@ -4,11 +4,9 @@
 ''' </summary>
 Public Class BibleBrowser
     Public Function WriteCode(ByVal lang As frmBrowser.BrowserLanguageStyle, ByVal refobj As ReferenceObj) As String
-        Dim retval As String
         Dim RefText As String
         Dim FormattedBodyText As String
         Dim Fonts As String = Nothing
-        Dim ending As String
         If lang = frmBrowser.BrowserLanguageStyle.English Then
             FormattedBodyText = GenerateEnglishBodyText(refobj)
             ' In the English table \f1 is the title font and \f0 the verse font; the body text
@@ -22,10 +20,8 @@ Public Class BibleBrowser
             ' \fs is in half-points, so the heading is 18 pt and the body 12 pt.
             RefText = "\b\f0\fs36 " & BooksOfBible(CBook) & " " & CChapter & ":" & CVerse & "\b0\fs24\par "
         End If
-        ' Closes the group opened by "{\rtf1" in the font header.
-        ending = " }"
-        retval = Fonts & RefText & FormattedBodyText & ending
-        Return retval
+        ' " }" closes the group opened by "{\rtf1" in the font header.
+        Return Fonts & RefText & FormattedBodyText & " }"
     End Function
 
     Private Function GenerateEnglishBodyText(ByVal refobj As ReferenceObj) As String
@@ -51,20 +47,15 @@ Public Class BibleBrowser
         Dim i, j As Integer
         Dim open As Boolean
         Dim foundnumber As Boolean
-        Dim skip As Boolean
         ReDim tempRawStr(refobj.NumberOfRefs)
         For i = 0 To refobj.NumberOfRefs
             tempRawStr(i) = ReferenceLib.GrkBibles(refobj.Refs(i)).Books(CBook).GetReference(CChapter, CVerse)
         Next
         Dim tmpstr() As String
         ReDim tmpstr(refobj.NumberOfRefs)
-        open = False
-        skip = False
-        foundnumber = False
         For i = 0 To refobj.NumberOfRefs
             ' Reset per translation so brace or number state never carries into the next text.
             open = False
-            skip = False
             foundnumber = False
             For j = 0 To tempRawStr(i).Length - 1
                 If Char.IsNumber(tempRawStr(i)(j)) Then

@@ -61,23 +61,19 @@ Public Class EnglishBible
         On Error Resume Next
         Dim ts As String
         ts = s.Replace(vbTab, "|")
-        Dim tmp As String
-        Dim j() As String
-        tmp = ts
-        j = tmp.Split(CChar("|"))
-        ts = j(1) & ":" & j(2) & " " & j(3)
+        Dim Fields() As String
+        Fields = ts.Split("|"c)
+        ts = Fields(1) & ":" & Fields(2) & " " & Fields(3)
         Return ts
     End Function
     Public Function ReferenceFromVerse(ByVal s As String) As String
         On Error Resume Next
         Dim ts As String
         ts = s.Replace(vbTab, "|")
-        Dim tmp As String
-        Dim j() As String
-        tmp = ts
-        j = tmp.Split(CChar("|"))
-        j(0) = GetBook(j(0))
-        ts = j(0) & " " & j(1) & ":" & j(2)
+        Dim Fields() As String
+        Fields = ts.Split("|"c)
+        Fields(0) = GetBook(Fields(0))
+        ts = Fields(0) & " " & Fields(1) & ":" & Fields(2)
         Return ts
     End Function
     ''' <summary>
@@ -86,7 +82,6 @@ Public Class EnglishBible
     ''' </summary>
     Public Function GetBook(ByVal sIn As String) As String
         On Error Resume Next
-        Dim retval As String
         Dim iBook As Integer
         If sIn(0) = "0" Then
             iBook = CInt(Val(sIn(1)))
@@ -96,15 +91,13 @@ Public Class EnglishBible
         End If
         iBook = iBook - 40
         If iBook > BooksOfBible.Length - 1 Then iBook = BooksOfBible.Length - 1
-        retval = BooksOfBible(iBook)
-        Return retval
+        Return BooksOfBible(iBook)
     End Function
     Public Sub New(ByVal filename As String)
         path = filename
         Dim IBibIn As New IO.StreamReader(filename)
         ActualLines = 0
         Dim CurLine As String = ""
-        Dim llp As Long = 0
         Do
             CurLine = IBibIn.ReadLine()
             ' Each index is its own line number, which GetVerse needs for the re-read.

@@ -49,9 +49,7 @@ Public Class BibleBrowser
         Dim Book As Integer
         Dim Chapter As Integer
         Dim Verse As Integer ' verse to jump to
-        Dim Book1 As String
         Dim BookRef As String
-        Dim Trailer As String
         Dim Words As String()
         Dim ChapterVerse As String()
         Dim LoopVar As Integer
@@ -105,8 +103,7 @@ Public Class BibleBrowser
     End Sub
 
     Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
-        Dim i As Integer = 0
-        lstVerse.SelectedIndex = i
+        lstVerse.SelectedIndex = 0
         GoToReference()
 
 
@@ -144,8 +141,7 @@ Public Class BibleBrowser
     End Sub
 
     Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
-        Dim i As Integer = lstVerse.Items.Count - 1
-        lstVerse.SelectedIndex = i
+        lstVerse.SelectedIndex = lstVerse.Items.Count - 1
         GoToReference()
 
     End Sub

@@ -79,12 +79,9 @@ Public Class CodeWriter
 
     Private Function GenerateGreekBodyText(ByVal refobj As ReferenceObj, ByVal index As Int32) As String
         On Error Resume Next
-        Dim OriginalBodyText As String = CStr(ReferenceLib.GrkBibles(refobj.Refs(index)).Books(CBook).GetReference(CChapter, CVerse))
-        Dim CleanBodyText As String, counter As Int32, BracketCounter As Boolean = False, strongscounter As Boolean = False
-        Dim lastSpace As Boolean = CBool(False)
-        BracketCounter = False
-        strongscounter = False
-        lastSpace = False
+        Dim OriginalBodyText As String = ReferenceLib.GrkBibles(refobj.Refs(index)).Books(CBook).GetReference(CChapter, CVerse)
+        Dim CleanBodyText As String, counter As Int32, BracketCounter As Boolean = False
+        Dim lastSpace As Boolean = False
         'Remove All Strongs Numbers (unneccessary) (Also removes all "footnotes" or whatever they are in the text)
         For counter = 0 To OriginalBodyText.Length - 1
             ' With GreekNumbers off, digits past index 5 are always dropped; earlier digits are

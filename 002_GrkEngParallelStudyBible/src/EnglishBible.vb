@@ -108,7 +108,6 @@ Public Class EnglishBible
         Dim sr As New IO.StreamReader(filename)
         ActualLines = 0
         Dim s As String = ""
-        Dim x As Long = 0
 
         Do
             s = sr.ReadLine()

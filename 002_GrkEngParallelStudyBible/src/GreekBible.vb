@@ -156,7 +156,7 @@ Public Class GreekBibleBook
                 Next
                 Reference(CInt(sCh), CInt(sVs)) = str2
             End If
-        ElseIf Formatting = 1 Then
+        ElseIf Formatting = BibleBookFormat.WHN27PRS Then
             If str.StartsWith("     ") Then
                 Dim ch As Integer
                 Dim firstnum As Boolean
@@ -182,7 +182,7 @@ Public Class GreekBibleBook
                 Next
                 Reference(CInt(sCh), CInt(sVs)) = str2
             End If
-        ElseIf Formatting = 2 Then
+        ElseIf Formatting = BibleBookFormat.SCRTR Then
             If str.StartsWith("          ") And Char.IsNumber(str.Chars(10)) Then
                 Dim ch As Integer
                 Dim firstnum As Boolean

@@ -22,7 +22,6 @@ Public Class frmLibraryManager
          DataSetName = "Untitled"
          Me.Text = DataSetName & " - Library Manager"
          NeedSaving = False
-         LibDataSet = Nothing
          LibDataSet = New DataSet(DataSetName)
 
          'Add one DataTable to the DataSet
